@@ -1,0 +1,49 @@
+Imports Microsoft.Win32
+Imports System.IO
+Public Class main
+    Private Sub btncancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btncancel.Click
+        Application.Exit()
+    End Sub
+
+    Private Sub btnuninstall_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnuninstall.Click
+        Dim regkey As RegistryKey
+        Try
+            ' Only the file menu entry is checked; if it is absent, every registry key is left in
+            ' place.
+            If My.Computer.Registry.ClassesRoot.OpenSubKey("*\shell\Create A Shortcut") IsNot Nothing Then
+                regkey = Registry.ClassesRoot.OpenSubKey("*\Shell", True)
+                regkey.DeleteSubKeyTree("Create A Shortcut")
+                regkey = Registry.ClassesRoot.OpenSubKey("Folder\Shell", True)
+                regkey.DeleteSubKeyTree("Create A Shortcut")
+                ' Writing under LocalMachine needs administrator rights; otherwise the exception
+                ' goes to the catch and the remaining keys stay.
+                regkey = Registry.LocalMachine.OpenSubKey("Software", True)
+                regkey.DeleteSubKeyTree("Create A Shortcut")
+                regkey = Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Uninstall", True)
+                regkey.DeleteSubKeyTree("Create A Shortcut")
+                regkey = Registry.CurrentUser.OpenSubKey("Software", True)
+                regkey.DeleteSubKeyTree("Create A Shortcut")
+                regkey.Close()
+            End If
+        Catch
+            MsgBox("The menu items do not exists. Try reinstalling the application then run Uninstaller again")
+            btnuninstall.Enabled = False
+            btncancel.Text = "Close"
+        End Try
+
+        ' The folder is deleted even when the registry step failed and the message was shown.
+        Dim path As String = lblpath.Text
+        Dim dirinfo As New DirectoryInfo(path)
+        dirinfo.Delete(True)
+        btnuninstall.Enabled = False
+        btncancel.Text = "Close"
+    End Sub
+
+    Private Sub main_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' The install folder is read here, before any uninstall, because the click handler deletes
+        ' this settings key. The off-screen label holds the path until then.
+        Dim regkey As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\Create A Shortcut", True)
+        Dim value As Object = regkey.GetValue("path")
+        lblpath.Text = value
+    End Sub
+End Class
