@@ -25,7 +25,7 @@ Public Class InstallerTests
                 resources.GetManifestResourceStream("Create_A_Shortcut_Installer." & name).CopyTo(embedded)
                 Assert.Equal(embedded.ToArray(), File.ReadAllBytes(Path.Combine(temp, "Create A Shortcut", name)))
             Next
-            Dim command As String = """" & folder & "\CreateAShortcut.exe""""%1"""
+            Dim command As String = """" & folder & "\CreateAShortcut.exe"" ""%1"""
             Assert.Equal(command, Registry.GetValue("HKEY_CLASSES_ROOT\*\shell\Create A Shortcut\command", "", Nothing))
             Assert.Equal(command, Registry.GetValue("HKEY_CLASSES_ROOT\Folder\shell\Create A Shortcut\command", "", Nothing))
             Assert.Equal(folder, Registry.GetValue("HKEY_LOCAL_MACHINE\Software\Create A Shortcut", "", Nothing))

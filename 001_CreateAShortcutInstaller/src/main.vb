@@ -20,6 +20,7 @@ Public Class main
         Catch
             MsgBox("Create A Shortcut is allready installed on this system. Use Control Panel\Programs and Features to Uninstall")
         End Try
+        installedWIN7?.Close()
     End Sub
 
     ''' <summary>
@@ -35,24 +36,24 @@ Public Class main
         My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\*\shell\Create A Shortcut", "Position", "Bottom")
         ' Doubled quotes become literal quotes, and Explorer replaces %1 with the path of the
         ' clicked item.
-        My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\*\shell\Create A Shortcut\command", "", """" & txtpath.Text & "\CreateAShortcut.exe""""%1""")
+        My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\*\shell\Create A Shortcut\command", "", """" & txtpath.Text & "\CreateAShortcut.exe"" ""%1""")
         My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\Folder\shell\Create A Shortcut", "", "Create A Shortcut")
         My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\Folder\shell\Create A Shortcut", "icon", txtpath.Text & "\CreateAShortcut.exe")
         My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\Folder\shell\Create A Shortcut", "Position", "Bottom")
-        My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\Folder\shell\Create A Shortcut\command", "", """" & txtpath.Text & "\CreateAShortcut.exe""""%1""")
+        My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\Folder\shell\Create A Shortcut\command", "", """" & txtpath.Text & "\CreateAShortcut.exe"" ""%1""")
         ' Writing under HKEY_LOCAL_MACHINE needs the process to run with administrator rights.
         My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\Create A Shortcut", "", txtpath.Text)
         My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\Create A Shortcut", "Application Path", txtpath.Text & "\CreateAShortcut.exe")
         My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\Microsoft\Windows\CurrentVersion\Uninstall\Create A Shortcut", "DisplayName", "Create A Shortcut")
         My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\Microsoft\Windows\CurrentVersion\Uninstall\Create A Shortcut", "Displayicon", txtpath.Text & "\CreateAShortcut.exe")
         My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\Microsoft\Windows\CurrentVersion\Uninstall\Create A Shortcut", "Publisher", "Lee Nordavio")
-        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\Microsoft\Windows\CurrentVersion\Uninstall\Create A Shortcut", "InstallLocation", txtpath.Text & "\CreateAShortcut.exe")
+        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\Microsoft\Windows\CurrentVersion\Uninstall\Create A Shortcut", "InstallLocation", txtpath.Text)
         My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\Microsoft\Windows\CurrentVersion\Uninstall\Create A Shortcut", "VersionMajor", "1")
         My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\Microsoft\Windows\CurrentVersion\Uninstall\Create A Shortcut", "VersionMinor", "0")
         My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\Microsoft\Windows\CurrentVersion\Uninstall\Create A Shortcut", "DisplayVersion", "1.0")
         My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\Microsoft\Windows\CurrentVersion\Uninstall\Create A Shortcut", "Publisher", "Lee Nordavio")
-        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\Microsoft\Windows\CurrentVersion\Uninstall\Create A Shortcut", "EstimatedSize", "72 KB")
-        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\Microsoft\Windows\CurrentVersion\Uninstall\Create A Shortcut", "URLInfoAbout", "http:\\www.mivaren.com")
+        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\Microsoft\Windows\CurrentVersion\Uninstall\Create A Shortcut", "EstimatedSize", 72)
+        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\Microsoft\Windows\CurrentVersion\Uninstall\Create A Shortcut", "URLInfoAbout", "http://www.mivaren.com")
         My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\Microsoft\Windows\CurrentVersion\Uninstall\Create A Shortcut", "UninstallString", txtpath.Text & "\preuninstaller.exe")
         ' CreateDirectory also builds missing parent folders and does nothing if the folder
         ' already exists.
@@ -91,7 +92,7 @@ Public Class main
     End Sub
 
     Private Sub LinkLabel2_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel2.LinkClicked
-        ' This relies on txtpath.Text still holding the folder that was used for the install.
-        System.Diagnostics.Process.Start(txtpath.Text & "\Release Notes.txt")
+        ' The folder that the install recorded, even if txtpath.Text was changed since.
+        System.Diagnostics.Process.Start(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\Create A Shortcut", "", txtpath.Text) & "\Release Notes.txt")
     End Sub
 End Class
