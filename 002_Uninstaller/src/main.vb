@@ -13,28 +13,37 @@ Public Class main
             If My.Computer.Registry.ClassesRoot.OpenSubKey("*\shell\Create A Shortcut") IsNot Nothing Then
                 regkey = Registry.ClassesRoot.OpenSubKey("*\Shell", True)
                 regkey.DeleteSubKeyTree("Create A Shortcut")
+                regkey.Close()
                 regkey = Registry.ClassesRoot.OpenSubKey("Folder\Shell", True)
                 regkey.DeleteSubKeyTree("Create A Shortcut")
+                regkey.Close()
                 ' Writing under LocalMachine needs administrator rights; otherwise the exception
                 ' goes to the catch and the remaining keys stay.
                 regkey = Registry.LocalMachine.OpenSubKey("Software", True)
                 regkey.DeleteSubKeyTree("Create A Shortcut")
+                regkey.Close()
                 regkey = Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Uninstall", True)
                 regkey.DeleteSubKeyTree("Create A Shortcut")
+                regkey.Close()
                 regkey = Registry.CurrentUser.OpenSubKey("Software", True)
                 regkey.DeleteSubKeyTree("Create A Shortcut")
                 regkey.Close()
             End If
-        Catch
-            MsgBox("The menu items do not exists. Try reinstalling the application then run Uninstaller again")
+        Catch ex As Exception
+            MsgBox("The menu items could not be removed: " & ex.Message)
             btnuninstall.Enabled = False
             btncancel.Text = "Close"
+            Exit Sub
         End Try
 
-        ' The folder is deleted even when the registry step failed and the message was shown.
-        Dim path As String = lblpath.Text
-        Dim dirinfo As New DirectoryInfo(path)
-        dirinfo.Delete(True)
+        ' The folder is deleted only when the registry step did not fail.
+        Try
+            Dim path As String = lblpath.Text
+            Dim dirinfo As New DirectoryInfo(path)
+            dirinfo.Delete(True)
+        Catch ex As Exception
+            MsgBox("The install folder could not be deleted: " & ex.Message)
+        End Try
         btnuninstall.Enabled = False
         btncancel.Text = "Close"
     End Sub
@@ -43,7 +52,8 @@ Public Class main
         ' The install folder is read here, before any uninstall, because the click handler deletes
         ' this settings key. The off-screen label holds the path until then.
         Dim regkey As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\Create A Shortcut", True)
-        Dim value As Object = regkey.GetValue("path")
+        Dim value As Object = regkey?.GetValue("path")
+        regkey?.Close()
         lblpath.Text = value
     End Sub
 End Class
