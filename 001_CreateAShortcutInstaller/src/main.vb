@@ -15,7 +15,7 @@ Public Class main
                 btninstall.Visible = False
             Else
                 btninstall.Enabled = True
-                btninstall.Text = ("Install")
+                btninstall.Text = "Install"
             End If
         Catch
             MsgBox("Create A Shortcut is allready installed on this system. Use Control Panel\Programs and Features to Uninstall")
@@ -58,11 +58,11 @@ Public Class main
         ' CreateDirectory also builds missing parent folders and does nothing if the folder
         ' already exists.
         Directory.CreateDirectory(txtpath.Text)
-        embeddeditems.SaveToDisk("CreateAShortcut.exe", (txtpath.Text & "\CreateAShortcut.exe"))
-        embeddeditems.SaveToDisk("Interop.IWshRuntimeLibrary.dll", (txtpath.Text & "\Interop.IWshRuntimeLibrary.dll"))
-        embeddeditems.SaveToDisk("preuninstaller.exe", (txtpath.Text & "\preuninstaller.exe"))
-        embeddeditems.SaveToDisk("Release Notes.txt", (txtpath.Text & "\Release Notes.txt"))
-        embeddeditems.SaveToDisk("www.mivaren.com.url", (txtpath.Text & "\www.mivaren.com.url"))
+        embeddeditems.SaveToDisk("CreateAShortcut.exe", txtpath.Text & "\CreateAShortcut.exe")
+        embeddeditems.SaveToDisk("Interop.IWshRuntimeLibrary.dll", txtpath.Text & "\Interop.IWshRuntimeLibrary.dll")
+        embeddeditems.SaveToDisk("preuninstaller.exe", txtpath.Text & "\preuninstaller.exe")
+        embeddeditems.SaveToDisk("Release Notes.txt", txtpath.Text & "\Release Notes.txt")
+        embeddeditems.SaveToDisk("www.mivaren.com.url", txtpath.Text & "\www.mivaren.com.url")
         ' Disabling Install stops a second run from rewriting the keys and files.
         btninstall.Enabled = False
         btncancel.Text = "Close"
