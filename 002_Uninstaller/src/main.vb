@@ -38,9 +38,7 @@ Public Class main
 
         ' The folder is deleted only when the registry step did not fail.
         Try
-            Dim path As String = lblpath.Text
-            Dim dirinfo As New DirectoryInfo(path)
-            dirinfo.Delete(True)
+            Directory.Delete(lblpath.Text, True)
         Catch ex As Exception
             MsgBox("The install folder could not be deleted: " & ex.Message)
         End Try
@@ -52,8 +50,7 @@ Public Class main
         ' The install folder is read here, before any uninstall, because the click handler deletes
         ' this settings key. The off-screen label holds the path until then.
         Dim regkey As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\Create A Shortcut", True)
-        Dim value As Object = regkey?.GetValue("path")
+        lblpath.Text = regkey?.GetValue("path")
         regkey?.Close()
-        lblpath.Text = value
     End Sub
 End Class
