@@ -87,7 +87,7 @@ Public Class main
         System.Diagnostics.Process.Start("http://www.mivaren.com/")
     End Sub
 
-    Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picdonate.Click
+    Private Sub picdonate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picdonate.Click
         System.Diagnostics.Process.Start("https://www.paypal.com/cgi-bin/webscr?cmd=_donations&business=donations@example.com&item_name=Image//www.paypal.com/cgi-bin/webscr?cmd=_donations&business=donations@example.com&item_name=Create A Shortcut Donation Page    Thank You for your Contribution&&no_shipping=0&no_note=0&currency_code=USD&lc=US&bn=PP%2dDonationsBF&charset=UTF%2d8")
     End Sub
 
